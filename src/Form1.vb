@@ -6,7 +6,9 @@ Public Class Form1
 
     'Namespase追加
 
-    Public Declare Sub Sleep Lib "kernel32.dll" (ByVal Milliseconds As Integer)
+    Public Shared Sub Sleep(ByVal Milliseconds As Integer)
+        System.Threading.Thread.Sleep(Milliseconds)
+    End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         ' Each command is "S", a channel character, 1 for on or 0 for off, then CRLF. Channels 10
