@@ -1,6 +1,7 @@
 Public Class Form1Tests
 
-    ' Runs action, closing each message box that it opens; returns their texts.
+    ' Runs action, closing each message box that it opens; returns their texts (Mono's message box
+    ' keeps its text in msgbox_text).
     Private Shared Function Messages(action As Action) As List(Of String)
         Dim texts As New List(Of String)
         Using timer As New Timer With {.Interval = 100}
