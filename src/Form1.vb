@@ -206,7 +206,7 @@ Public Class Form1
         ' result, so the list stays empty and COM_Open rejects every command.
         i = Cmb_ComNo.Items.Count
         If i = 0 Then
-            MsgBox("有効なCOMポートがありません", MsgBoxStyle.OkOnly, MessageBoxIcon.Error)
+            MsgBox("有効なCOMポートがありません", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
 
         Else
             Ret = True
@@ -241,7 +241,7 @@ Public Class Form1
             ' The write fails after WriteTimeout, 500 ms.
             SerialPort1.Write(sSend)
         Catch ex As Exception
-            MsgBox("コマンド送信エラー", MsgBoxStyle.OkOnly, MessageBoxIcon.Error)
+            MsgBox("コマンド送信エラー", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
             Exit Function
         End Try
         ' This blocks the UI thread for 20 ms before reading. The read itself can then wait up to
@@ -265,7 +265,7 @@ Public Class Form1
 
         ' An empty selection and COM1 are always rejected, even when COM1 appears in the list.
         If Cmb_ComNo.Text = "COM1" Or Cmb_ComNo.Text = "" Then
-            MsgBox("COM番号エラー　有効なCOMを選択してください", MsgBoxStyle.OkOnly, MessageBoxIcon.Error)
+            MsgBox("COM番号エラー　有効なCOMを選択してください", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
             Exit Function
         End If
 
@@ -317,7 +317,7 @@ Public Class Form1
             ' is reported as an error.
             receiveLen = SerialPort1.Read(receiveData, 0, 5)
         Catch ex As TimeoutException
-            MsgBox("COM受信タイムオーバー", MsgBoxStyle.OkOnly, MessageBoxIcon.Error)
+            MsgBox("COM受信タイムオーバー", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
             Exit Function
         End Try
 
