@@ -1,4 +1,3 @@
-Imports System.Runtime.InteropServices
 Imports System.ComponentModel
 
 Public Class Form1
