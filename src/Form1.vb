@@ -192,7 +192,6 @@ Public Class Form1
 
     Private Function Active_COM() As Boolean
         Dim Ret As Boolean = False
-        Dim i As Short
         Cmb_ComNo.Items.Clear()
 
         'シリアルポート名の一覧を取得する
@@ -203,8 +202,7 @@ Public Class Form1
         Next
         ' When no port is found, a message is shown and False is returned. Form1_Load ignores the
         ' result, so the list stays empty and COM_Open rejects every command.
-        i = Cmb_ComNo.Items.Count
-        If i = 0 Then
+        If Cmb_ComNo.Items.Count = 0 Then
             MsgBox("有効なCOMポートがありません", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
 
         Else
@@ -227,8 +225,6 @@ Public Class Form1
         ' Opens the port if needed, sends one command and waits for a reply. Returns True only
         ' when both succeed, and every failure shows a message first. The checkbox keeps its new
         ' state whatever the outcome.
-        Dim Ret As Boolean = False
-
         If Not COM_Open() Then
             Exit Function
         End If
@@ -252,16 +248,13 @@ Public Class Form1
             Exit Function
         End If
 
-        Ret = True
-        Return Ret
+        Return True
 
     End Function
 
     'COM port open
 
     Private Function COM_Open() As Boolean
-        Dim Ret As Boolean = False
-
         ' An empty selection and COM1 are always rejected, even when COM1 appears in the list.
         If Cmb_ComNo.Text = "COM1" Or Cmb_ComNo.Text = "" Then
             MsgBox("COM番号エラー　有効なCOMを選択してください", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
@@ -273,8 +266,7 @@ Public Class Form1
             ' Once open, the port stays open until the form closes, so a different combo box
             ' selection has no effect after the first successful command.
             If SerialPort1.IsOpen Then
-                Ret = True
-                Return Ret
+                Return True
             End If
             SerialPort1.PortName = Cmb_ComNo.Text
             SerialPort1.Open()
@@ -294,27 +286,23 @@ Public Class Form1
         Catch ex As Exception
             ' The port stays closed, so the next checkbox change tries to open it again.
             MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return Ret
+            Return False
 
         End Try
 
-        Ret = True
-
-        Return Ret
+        Return True
     End Function
 
 
     'COM Receive
 
     Private Function ReceiveSerialData() As Boolean
-        Dim Ret As Boolean = False
-        Dim receiveLen As Integer
         Dim receiveData(4) As Byte               '受信データ配列
         Try
             ' Read returns as soon as at least one byte is available, up to five, so any reply of
             ' one byte or more counts as success. Only silence for the full ReadTimeout of 1000 ms
             ' is reported as an error.
-            receiveLen = SerialPort1.Read(receiveData, 0, 5)
+            SerialPort1.Read(receiveData, 0, 5)
         Catch ex As TimeoutException
             MsgBox("COM受信タイムオーバー", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
             Exit Function
