@@ -302,7 +302,7 @@ Public Class Form1
             ' Read returns as soon as at least one byte is available, up to five, so any reply of
             ' one byte or more counts as success. Only silence for the full ReadTimeout of 1000 ms
             ' is reported as an error.
-            SerialPort1.Read(receiveData, 0, 5)
+            SerialPort1.Read(receiveData, 0, receiveData.Length)
         Catch ex As TimeoutException
             MsgBox("COM受信タイムオーバー", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
             Exit Function
